@@ -49,7 +49,7 @@ Public Interface ILevelRenderPlane
     ''' </summary>
     ReadOnly Property LevelPlane() As Byte
     ''' <summary>
-    ''' Specifies which level is currently being displayed by a given plane to which study has been
+    ''' Specifies which level is currently being displayed by a given plane to which it has been
     ''' attached.
     ''' </summary>
     ''' <param name="Level">The level being displayed.</param>
